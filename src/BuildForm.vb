@@ -1,3 +1,6 @@
+Imports Microsoft.Office.Interop
+Imports System.IO
+
 Partial Public Class BuildForm
 
     Dim DescGridLinkBorder As String = "Compact table of book covers." & vbCrLf & _
@@ -84,6 +87,10 @@ Partial Public Class BuildForm
                 Dummy = Dummy & IIf(j = LBound(idx), "", vbCrLf) & _
                         Form1.mCatalog(idx(j)).Title
             Next
+            If UBound(idx) >= 0 Then
+                DialogGeneral.InitTextButtons(Dummy, "Build", "Cancel")
+                If DialogGeneral.ShowDialog() <> DialogResult.OK Then Exit Sub
+            End If
             Me.Hide()
             If RadioButton7.Checked Then
                 BuildMethod3(idx, False)
@@ -95,6 +102,143 @@ Partial Public Class BuildForm
     Private Sub BuildMethod1(ByRef OurTypes() As Integer, ByVal UseBorder As Boolean)
     End Sub
     Private Sub BuildMethod2(ByRef OurTypes() As Integer, ByVal bSize As Integer)
+    End Sub
+    ''' <summary>
+    ''' Tight Table layout: one table of covers, 6, 4 or 3 a row (RadioButton1/2/3), each with
+    ''' TextBox1's text linked to the book under it and, when any of CheckBox1-9 is checked, a
+    ''' footnote holding those items, its mark after "Details" with CheckBox26. The borders show
+    ''' with UseBorder or CheckBox10.
+    ''' </summary>
+    Private Sub BuildMethod3(ByRef OurTypes() As Integer, ByVal UseBorder As Boolean)
+        Dim wrdApp As Word.Application
+        Dim wrdDoc As Word.Document
+        Dim wrdTbl As Word.Table
+        Dim oRng As Word.Range
+        Dim items() As CheckBox = {CheckBox1, CheckBox2, CheckBox3, CheckBox4, CheckBox5, CheckBox6, CheckBox7, CheckBox8, CheckBox9}
+        Dim perRow As Integer = IIf(RadioButton1.Checked, 6, IIf(RadioButton2.Checked, 4, 3))
+        Dim first As Boolean
+
+        If UBound(OurTypes) < 0 Then Exit Sub
+        wrdApp = CreateObject("Word.Application")
+        wrdDoc = wrdApp.Documents.Add()
+        wrdTbl = wrdDoc.Tables.Add(wrdDoc.Content, (UBound(OurTypes) + perRow) \ perRow, perRow)
+        wrdTbl.Borders.Enable = UseBorder Or CheckBox10.Checked
+        For j As Integer = 0 To UBound(OurTypes)
+            oRng = wrdTbl.Cell(j \ perRow + 1, j Mod perRow + 1).Range
+            AddCover(wrdDoc, oRng, OurTypes(j), CoverWidth(wrdDoc, perRow), TextBox1.Text)
+            If items.Any(Function(c) c.Checked) Then
+                oRng.InsertAfter(vbCr & IIf(CheckBox26.Checked, "Details", ""))
+                oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
+                oRng = wrdDoc.Footnotes.Add(oRng).Range
+                first = True
+                For i As Integer = 0 To UBound(items)
+                    If items(i).Checked Then
+                        If Not first Then
+                            oRng.InsertAfter(vbCr)
+                            oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
+                        End If
+                        AddBookItem(oRng, i, items(i).Text, OurTypes(j), False)
+                        first = False
+                    End If
+                Next
+            End If
+        Next
+        wrdApp.Visible = True
+        wrdApp.Activate()
+    End Sub
+    ''' <summary>
+    ''' Individual Tables: a table per book, after an empty paragraph. On the left the cover, sized
+    ''' as 6, 4 or 3 covers a row (bSize, or RadioButton6/5/4 when it is 0), and with CheckBox25
+    ''' TextBox2's text linked to the book; on the right a row per checked item. CheckBox21 and
+    ''' CheckBox24 show the outside and inside borders, CheckBox23 makes the cover column as wide
+    ''' as the widest cover, and the width at tWidListbox's TopIndex is the table's, in inches.
+    ''' </summary>
+    Private Sub BuildMethod4(ByRef OurTypes() As Integer, ByVal bSize As Integer)
+        Dim wrdApp As Word.Application
+        Dim wrdDoc As Word.Document
+        Dim wrdTbl As Word.Table
+        Dim tables As New List(Of Word.Table)
+        Dim items() As CheckBox = {CheckBox19, CheckBox18, CheckBox17, CheckBox16, CheckBox15, CheckBox14, CheckBox13, CheckBox12, CheckBox11, CheckBox20}
+        Dim rows As List(Of Integer) = Enumerable.Range(0, items.Length).Where(Function(i) items(i).Checked).ToList()
+        Dim widest As Single = 0
+        Dim tblWidth As Single
+
+        If UBound(OurTypes) < 0 Then Exit Sub
+        If bSize = 0 Then bSize = IIf(RadioButton6.Checked, 6, IIf(RadioButton5.Checked, 4, 3))
+        wrdApp = CreateObject("Word.Application")
+        wrdDoc = wrdApp.Documents.Add()
+        For j As Integer = 0 To UBound(OurTypes)
+            wrdTbl = wrdDoc.Tables.Add(wrdDoc.Content.Paragraphs.Add.Range, Math.Max(rows.Count, 1), 2)
+            If rows.Count > 1 Then wrdTbl.Cell(1, 1).Merge(wrdTbl.Cell(rows.Count, 1))
+            widest = Math.Max(widest, AddCover(wrdDoc, wrdTbl.Cell(1, 1).Range, OurTypes(j), CoverWidth(wrdDoc, bSize), IIf(CheckBox25.Checked, TextBox2.Text, "")))
+            For r As Integer = 0 To rows.Count - 1
+                AddBookItem(wrdTbl.Cell(r + 1, 2).Range, rows(r), items(rows(r)).Text, OurTypes(j), CheckBox22.Checked)
+            Next
+            wrdTbl.Borders.OutsideLineStyle = IIf(CheckBox21.Checked, Word.WdLineStyle.wdLineStyleSingle, Word.WdLineStyle.wdLineStyleNone)
+            wrdTbl.Borders.InsideLineStyle = IIf(CheckBox24.Checked, Word.WdLineStyle.wdLineStyleSingle, Word.WdLineStyle.wdLineStyleNone)
+            tables.Add(wrdTbl)
+        Next
+        tblWidth = wrdApp.InchesToPoints(CSng(tWidListbox.Items(tWidListbox.TopIndex)))
+        For Each wrdTbl In tables
+            wrdTbl.Columns(1).Width = IIf(CheckBox23.Checked And widest > 0, widest, tblWidth / 2)
+            wrdTbl.Columns(2).Width = tblWidth - wrdTbl.Columns(1).Width
+        Next
+        wrdApp.Visible = True
+        wrdApp.Activate()
+    End Sub
+    ''' <summary>
+    ''' The width of a cover when perRow covers fill the page's text width.
+    ''' </summary>
+    Private Function CoverWidth(ByVal wrdDoc As Word.Document, ByVal perRow As Integer) As Single
+        With wrdDoc.PageSetup
+            Return (.PageWidth - .LeftMargin - .RightMargin) / perRow
+        End With
+    End Function
+    ''' <summary>
+    ''' Puts the book's cover at oRng, Width wide with its proportions kept, and under it LinkText
+    ''' linked to the book (logosres: and its ResourceId) when there is any; oRng is left after
+    ''' them. Returns the cover's width, 0 when the book has no cover file.
+    ''' </summary>
+    Private Function AddCover(ByVal wrdDoc As Word.Document, ByRef oRng As Word.Range, ByVal idx As Integer, ByVal Width As Single, ByVal LinkText As String) As Single
+        Dim shp As Word.InlineShape
+        AddCover = 0
+        oRng.Collapse(Word.WdCollapseDirection.wdCollapseStart)
+        If File.Exists(Form1.mCatalog(idx).CoverFile) Then
+            shp = wrdDoc.InlineShapes.AddPicture(Form1.mCatalog(idx).CoverFile, False, True, oRng)
+            shp.Height = shp.Height * Width / shp.Width
+            shp.Width = Width
+            oRng = shp.Range
+            oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
+            AddCover = Width
+        End If
+        If LinkText <> "" Then
+            oRng.InsertAfter(vbCr)
+            oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
+            oRng.InsertAfter(LinkText)
+            wrdDoc.Hyperlinks.Add(oRng, "logosres:" & Form1.mCatalog(idx).ResourceId)
+            oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
+        End If
+    End Function
+    ''' <summary>
+    ''' Writes at oRng the Heading, bold with BoldHead, then the book's item that stands at Item in
+    ''' the panels' lists: Title, Author(s), Publisher, Publish date, Resource ID, L4 type, Your
+    ''' Tag(s), Series info, Description, or Your Comments, whose place stays empty. oRng is left
+    ''' after it.
+    ''' </summary>
+    Private Sub AddBookItem(ByRef oRng As Word.Range, ByVal Item As Integer, ByVal Heading As String, ByVal idx As Integer, ByVal BoldHead As Boolean)
+        oRng.Collapse(Word.WdCollapseDirection.wdCollapseStart)
+        oRng.InsertAfter(Heading & ": ")
+        oRng.Font.Bold = BoldHead
+        oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
+        If Item = 8 Then
+            AddDescToWord(oRng, idx)
+        Else
+            With Form1.mCatalog(idx)
+                oRng.InsertAfter(Choose(Item + 1, .Title, ConvertAuthor(idx), ConvertPublisher(idx), .PubDate, .ResourceId, .Type, ConvertTags(idx), .Series, "", ""))
+            End With
+            oRng.Font.Bold = False
+            oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
+        End If
     End Sub
     ''' <summary>
     ''' Resetting CurLBtop to -1 makes the first tick refresh the text and picture even if TopIndex

@@ -71,7 +71,8 @@ Public Class Form2
     End Sub
 
     Private Sub UserFolderCbox_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles UserFolderCbox.SelectedIndexChanged
-        ' Item, selected from the 'UserFolderCbox'
+        ' Item, selected from the 'UserFolderCbox'; none while the list is cleared
+        If UserFolderCbox.SelectedIndex < 0 Then Exit Sub
         prgmLabel.Text = UserFolderCbox.Items(UserFolderCbox.SelectedIndex).ToString
     End Sub
 
