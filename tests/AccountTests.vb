@@ -48,6 +48,7 @@ Public Class AccountTests
                  Assert.Equal(3, Module1.logosUser.mCnt)
                  Assert.True(Forms.Form1.RadioButton3.Checked)
                  Assert.Equal("Verbum_MaryRoe", Forms.Form1.RadioButton3.Text)
+                 Assert.False(IO.File.Exists(Forms.Form1.OurDocDBfname))
              End Sub)
     End Sub
 
@@ -78,6 +79,19 @@ Public Class AccountTests
                  Assert.Equal(10, Module1.logosUser.mCnt)
                  Assert.Equal("JohnDoe", Module1.logosUser.LogosRegUsers(Module1.logosUser.LogosResIdx).Name)
                  Assert.Equal(10, Forms.Form1.ListView1.Items.Count)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AMissingCatalogCopyCountsNoBooks()
+        OnUi(Sub()
+                 ChooseFolder("JohnDoe")
+                 IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath(), "L4Bibl2", "catalog.db"))
+                 Dim msgTxt As String = ""
+                 Forms.Form1.ReadlibraryInfoFromCatalogDB(msgTxt, False)
+                 Assert.Equal(0, Module1.logosUser.mCnt)
+                 Assert.Single(Forms.Form1.mCatalog)
+                 Assert.StartsWith("Could not read the library catalog", msgTxt)
              End Sub)
     End Sub
 

@@ -58,16 +58,11 @@ Friend Module App
     End Sub
 
     ''' <summary>
-    ''' Shows Form1 once, as the program's start does, with the sample data as the local
-    ''' application data folder.
+    ''' Shows Form1 once, as the program's start does. The test command points XDG_DATA_HOME, the
+    ''' local application data folder, at the sample data in stubs/.
     ''' </summary>
     Friend Sub Start()
         If Started Then Return
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "stubs", "Logos4"))
-            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(root, "stubs"))
         Forms.Form1.Show()
         Form2First = Forms.Form2.Visible AndAlso Not Forms.Form1.Visible
         Started = True
