@@ -39,7 +39,8 @@ Partial Public Class BuildForm
     ''' <summary>
     ''' Turns the titles listed in Form1.TextBox1, one per line, into catalog indexes, then hides
     ''' this form and builds. Matching is exact and case sensitive. The first catalog entry with
-    ''' that title wins, and a title listed twice is added twice.
+    ''' that title wins, and a title listed twice is added twice. When none matches, the form
+    ''' says so and stays open.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim Dummy As String = ""
@@ -81,6 +82,7 @@ Partial Public Class BuildForm
             Loop While b
             If UBound(idx) < 0 Then
                 MsgBox("No book titles found.")
+                Exit Sub
             End If
             Dummy = ""
             For j As Integer = LBound(idx) To UBound(idx)

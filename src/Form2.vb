@@ -40,8 +40,7 @@ Public Class Form2
 
         ' Choose something appropriate as default in the UserFolderCbox.Text field
         If UserFolderCbox.Items.Count > 0 Then
-            ' okBut_Click reads Items by SelectedIndex, so an item must be selected before OK is
-            ' pressed.
+            ' okBut_Click reads the name shown in the box, so the first one is shown.
             UserFolderCbox.Text = UserFolderCbox.Items(0).ToString
         End If
 
@@ -77,7 +76,7 @@ Public Class Form2
     End Sub
 
     Private Sub okBut_Click(sender As System.Object, e As System.EventArgs) Handles okBut.Click
-        ' Get 'UserFolderCbox.SelectedIndex'
+        ' Get the user folder named in 'UserFolderCbox'
         Dim prevLRegPath As String = logosUser.L4RegPath
         ' These values are saved so a folder without books can be undone; the restore rebuilds the
         ' derived paths from the saved registry path and folder.
@@ -86,10 +85,10 @@ Public Class Form2
         Dim prevSpecialFolderData As String = logosUser.L4SpecialFolderData
         Dim prevDocDBfname As String = logosUser.L4DocDBfname
 
-        ' Stays -1 if no name matches, and then nothing is changed. If names repeat, the first
-        ' match wins.
+        ' Stays -1 if no name matches, and then nothing is changed but a message. If names repeat,
+        ' the first match wins.
         Dim prevIdx As Integer = -1
-        Dim logosDir As String = UserFolderCbox.Items(UserFolderCbox.SelectedIndex).ToString
+        Dim logosDir As String = UserFolderCbox.Text
         Dim msgTxt As String = ""
 
         For lidx = LBound(logosUser.LogosRegUsers) To UBound(logosUser.LogosRegUsers)
@@ -162,8 +161,8 @@ Public Class Form2
                 MsgBox("Error: this UserFolder does Not contain any books")
             End If
         Else
-            ' Error: 
-            ' This should never happen, but just in case
+            ' Error: no list entry (none, or a name typed into the box)
+            MsgBox("Error: choose a UserFolder from the list")
         End If
 
     End Sub

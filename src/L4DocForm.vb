@@ -135,7 +135,7 @@ Public Class L4DocForm
         eStr = ""
 
         ' Each step sets eStr first so the handler can report which step failed. On any error the
-        ' handler shows it, disposes cmd, closes conn and returns False.
+        ' handler shows it, closes reader, disposes cmd, closes conn and returns False.
         On Error GoTo ErrHandler
 
         'quick test for valid DB
@@ -191,6 +191,7 @@ Public Class L4DocForm
         End While
         If Not found Then
             eStr = "CollectInfoFromDB -- Table: 'DocumentInfo' not found"
+            reader.Close()
             cmd.Dispose()
             conn.Close()
             Return False
@@ -253,6 +254,7 @@ Public Class L4DocForm
         End While
 
         eStr = "CollectInfoFromDB -- Closing DB cmd & conn."
+        reader.Close()
         cmd.Dispose()
         conn.Close()
         Return True
@@ -267,6 +269,9 @@ ErrHandler:
         Err.Clear()
         MsgBox(eStr)
 
+        If Not IsNothing(reader) Then
+            reader.Close()
+        End If
         If Not IsNothing(cmd) Then
             cmd.Dispose()
         End If
@@ -315,8 +320,8 @@ ErrHandler:
                     YourTypeList.Count += 1
                 End If
             Next i
-            'sort list of doc types
-            Array.Sort(YourTypeList.Types)
+            'sort list of doc types, "All" staying in slot 0
+            Array.Sort(YourTypeList.Types, 1, YourTypeList.Count - 1)
             FoundIt = False
         End If  'end LocTypes
 
@@ -411,9 +416,10 @@ ErrHandler:
             typeStr = YourTypeList.Types(Pos)
             TypeRadioButs(i).Text = typeStr     'this one
             TypeRadioButs(i).Checked = False
-            ' Matches by text, so the checked button is the one showing the selected type. If that
-            ' type is scrolled out of view, lastSelType stays 0 and the first button is checked.
-            If typeStr = YourTypeList.Types(TypesPos) Then
+            ' Matches by slot, so the checked button is the one showing the selected type, never a
+            ' padded one. If that type is scrolled out of view, lastSelType stays 0 and the first
+            ' button is checked.
+            If i + VScrollBar1.Value = TypesPos Then
                 lastSelType = i
             End If
         Next i
@@ -437,7 +443,7 @@ ErrHandler:
     End Sub
     Private Sub VScrollBar1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VScrollBar1.MouseWheel
         'allows user to scroll using mouse balls (if they have one)
-        If e.Delta = 120 Then 'time to scroll up
+        If e.Delta > 0 Then 'time to scroll up
             If VScrollBar1.Value - VScrollBar1.SmallChange >= 0 Then
                 VScrollBar1.Value -= VScrollBar1.SmallChange
             Else
@@ -639,10 +645,13 @@ ErrHandler:
         Exit Sub
 
 ErrHandler:
-        ' End stops the whole program, not just this build.
+        ' Only this build stops: Word is closed unsaved, as on cancel, and the form is usable again.
         Location = "BuildDocumentDocx: " & Location
         MsgBox(Location)
-        End
+        If Not IsNothing(wrdApp) Then wrdApp.Quit(False)
+        DialogSplashscreen.Hide()
+        Button12.Visible = True
+        Me.Enabled = True
 
     End Sub
 

@@ -62,6 +62,10 @@ Public Class AccountTests
                  Dim said As List(Of String) = Answering(Sub() ChooseFolder("NewUser"))
                  Assert.Equal({"Error: this UserFolder does Not contain any books"}, said)
                  Assert.Equal(before, {user.L4RegPath, user.L4SpecialFolder, user.L4SpecialFolderData, user.L4DocDBfname})
+                 Forms.Form2.UserFolderCbox.SelectedIndex = -1
+                 Forms.Form2.UserFolderCbox.Text = "Nobody"
+                 Assert.Equal({"Error: choose a UserFolder from the list"}, Answering(Sub() Forms.Form2.okBut.PerformClick()))
+                 Assert.Equal(before, {user.L4RegPath, user.L4SpecialFolder, user.L4SpecialFolderData, user.L4DocDBfname})
                  Assert.True(Forms.Form2.Visible)
                  Assert.False(Forms.Form1.Visible)
              End Sub)

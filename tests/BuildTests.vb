@@ -95,7 +95,7 @@ Public Class BuildTests
                      Dim said As List(Of String) = Nothing
                      Assert.Equal("", Printed(Sub() said = Answering(Sub() .Button1.PerformClick())))
                      Assert.Equal({"No book titles found."}, said)
-                     .Show()
+                     Assert.True(.Visible)
                      .Button3.PerformClick()
                      Assert.False(.Visible)
                  End With

@@ -1,3 +1,4 @@
+Imports System.Data.SQLite
 Imports System.IO
 Imports L4_Bibl2
 
@@ -5,6 +6,23 @@ Imports L4_Bibl2
 ''' The documents list (L4DocForm) and its Build Docx.
 ''' </summary>
 Public Class DocumentTests
+
+    ''' <summary>
+    ''' Points Form1 at a copy of the sample DocumentInfo.db with one more document.
+    ''' </summary>
+    Private Shared Sub UseCopyWith(name As String, title As String)
+        Dim copy As String = Path.Combine(Path.GetTempPath(), "L4Bibl2", "extra.db")
+        File.Copy(Path.Combine(Path.GetTempPath(), "L4Bibl2", "DocumentInfo.db"), copy, True)
+        Using conn As New SQLiteConnection("Data Source=" & copy)
+            conn.Open()
+            Using cmd As New SQLiteCommand("insert into DocumentInfo (Name, Title, CreatedDate, IsDeleted) values (@name, @title, '2024-05-01T10:00:00Z', 0)", conn)
+                cmd.Parameters.AddWithValue("@name", name)
+                cmd.Parameters.AddWithValue("@title", title)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Forms.Form1.OurDocDBfname = copy
+    End Sub
 
     Private Shared Function VisibleTitles() As List(Of String)
         Return Forms.L4DocForm.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) CStr(r.Cells(2).Value)).ToList()
@@ -65,6 +83,29 @@ Public Class DocumentTests
                  Assert.Contains("[Untitled document](logos4:Unknown;title=Untitled_document)", lines)
                  Assert.False(Forms.DialogSplashscreen.Visible)
                  Assert.True(Forms.L4DocForm.Enabled)
+                 Forms.L4DocForm.Button1.PerformClick()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ATypeBeforeAllIsBuiltAndABuildErrorStopsOnlyTheBuild()
+        OnUi(Sub()
+                 ChooseFolder("JohnDoe")
+                 UseCopyWith("Document:Addendum:0015", "Appendix to the study")
+                 Forms.Form1.Button2.PerformClick()
+                 With Forms.L4DocForm
+                     Assert.Equal({"All", "Addendum", "Canvas"}, { .RadioButton1.Text, .RadioButton2.Text, .RadioButton3.Text})
+                     Assert.Contains("**Addendum**", Printed(Sub() .Button12.PerformClick()).Split(vbLf))
+                     .Button1.PerformClick()
+                 End With
+                 UseCopyWith("Document:Notes:0016", "")
+                 Forms.Form1.Button2.PerformClick()
+                 Dim said As List(Of String) = Nothing
+                 Assert.Equal("", Printed(Sub() said = Answering(Sub() Forms.L4DocForm.Button12.PerformClick())))
+                 Assert.StartsWith("BuildDocumentDocx: Adding doc title for Type: Notes", Assert.Single(said))
+                 Assert.False(Forms.DialogSplashscreen.Visible)
+                 Assert.True(Forms.L4DocForm.Enabled)
+                 Assert.True(Forms.L4DocForm.Button12.Visible)
                  Forms.L4DocForm.Button1.PerformClick()
              End Sub)
     End Sub
