@@ -89,10 +89,8 @@ Partial Public Class BuildForm
                 Dummy = Dummy & IIf(j = LBound(idx), "", vbCrLf) & _
                         Form1.mCatalog(idx(j)).Title
             Next
-            If UBound(idx) >= 0 Then
-                DialogGeneral.InitTextButtons(Dummy, "Build", "Cancel")
-                If DialogGeneral.ShowDialog() <> DialogResult.OK Then Exit Sub
-            End If
+            DialogGeneral.InitTextButtons(Dummy, "Build", "Cancel")
+            If DialogGeneral.ShowDialog() <> DialogResult.OK Then Exit Sub
             Me.Hide()
             If RadioButton7.Checked Then
                 BuildMethod3(idx, False)
@@ -120,7 +118,6 @@ Partial Public Class BuildForm
         Dim perRow As Integer = IIf(RadioButton1.Checked, 6, IIf(RadioButton2.Checked, 4, 3))
         Dim first As Boolean
 
-        If UBound(OurTypes) < 0 Then Exit Sub
         wrdApp = CreateObject("Word.Application")
         wrdDoc = wrdApp.Documents.Add()
         wrdTbl = wrdDoc.Tables.Add(wrdDoc.Content, (UBound(OurTypes) + perRow) \ perRow, perRow)
@@ -165,7 +162,6 @@ Partial Public Class BuildForm
         Dim widest As Single = 0
         Dim tblWidth As Single
 
-        If UBound(OurTypes) < 0 Then Exit Sub
         If bSize = 0 Then bSize = IIf(RadioButton6.Checked, 6, IIf(RadioButton5.Checked, 4, 3))
         wrdApp = CreateObject("Word.Application")
         wrdDoc = wrdApp.Documents.Add()
