@@ -99,9 +99,9 @@ Partial Public Class BuildForm
             End If
         End If
     End Sub
-    Private Sub BuildMethod1(ByRef OurTypes() As Integer, ByVal UseBorder As Boolean)
+    Private Sub BuildMethod1(ByRef OurBooks() As Integer, ByVal UseBorder As Boolean)
     End Sub
-    Private Sub BuildMethod2(ByRef OurTypes() As Integer, ByVal bSize As Integer)
+    Private Sub BuildMethod2(ByRef OurBooks() As Integer, ByVal bSize As Integer)
     End Sub
     ''' <summary>
     ''' Tight Table layout: one table of covers, 6, 4 or 3 a row (RadioButton1/2/3), each with
@@ -109,7 +109,7 @@ Partial Public Class BuildForm
     ''' footnote holding those items, its mark after "Details" with CheckBox26. The borders show
     ''' with UseBorder or CheckBox10.
     ''' </summary>
-    Private Sub BuildMethod3(ByRef OurTypes() As Integer, ByVal UseBorder As Boolean)
+    Private Sub BuildMethod3(ByRef OurBooks() As Integer, ByVal UseBorder As Boolean)
         Dim wrdApp As Word.Application
         Dim wrdDoc As Word.Document
         Dim wrdTbl As Word.Table
@@ -120,11 +120,11 @@ Partial Public Class BuildForm
 
         wrdApp = CreateObject("Word.Application")
         wrdDoc = wrdApp.Documents.Add()
-        wrdTbl = wrdDoc.Tables.Add(wrdDoc.Content, (UBound(OurTypes) + perRow) \ perRow, perRow)
+        wrdTbl = wrdDoc.Tables.Add(wrdDoc.Content, (UBound(OurBooks) + perRow) \ perRow, perRow)
         wrdTbl.Borders.Enable = UseBorder Or CheckBox10.Checked
-        For j As Integer = 0 To UBound(OurTypes)
+        For j As Integer = 0 To UBound(OurBooks)
             oRng = wrdTbl.Cell(j \ perRow + 1, j Mod perRow + 1).Range
-            AddCover(wrdDoc, oRng, OurTypes(j), CoverWidth(wrdDoc, perRow), TextBox1.Text)
+            AddCover(wrdDoc, oRng, OurBooks(j), CoverWidth(wrdDoc, perRow), TextBox1.Text)
             If items.Any(Function(c) c.Checked) Then
                 oRng.InsertAfter(vbCr & IIf(CheckBox26.Checked, "Details", ""))
                 oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
@@ -136,7 +136,7 @@ Partial Public Class BuildForm
                             oRng.InsertAfter(vbCr)
                             oRng.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
                         End If
-                        AddBookItem(oRng, i, items(i).Text, OurTypes(j), False)
+                        AddBookItem(oRng, i, items(i).Text, OurBooks(j), False)
                         first = False
                     End If
                 Next
@@ -152,7 +152,7 @@ Partial Public Class BuildForm
     ''' CheckBox24 show the outside and inside borders, CheckBox23 makes the cover column as wide
     ''' as the widest cover, and the width at tWidListbox's TopIndex is the table's, in inches.
     ''' </summary>
-    Private Sub BuildMethod4(ByRef OurTypes() As Integer, ByVal bSize As Integer)
+    Private Sub BuildMethod4(ByRef OurBooks() As Integer, ByVal bSize As Integer)
         Dim wrdApp As Word.Application
         Dim wrdDoc As Word.Document
         Dim wrdTbl As Word.Table
@@ -165,12 +165,12 @@ Partial Public Class BuildForm
         If bSize = 0 Then bSize = IIf(RadioButton6.Checked, 6, IIf(RadioButton5.Checked, 4, 3))
         wrdApp = CreateObject("Word.Application")
         wrdDoc = wrdApp.Documents.Add()
-        For j As Integer = 0 To UBound(OurTypes)
+        For j As Integer = 0 To UBound(OurBooks)
             wrdTbl = wrdDoc.Tables.Add(wrdDoc.Content.Paragraphs.Add.Range, Math.Max(rows.Count, 1), 2)
             If rows.Count > 1 Then wrdTbl.Cell(1, 1).Merge(wrdTbl.Cell(rows.Count, 1))
-            widest = Math.Max(widest, AddCover(wrdDoc, wrdTbl.Cell(1, 1).Range, OurTypes(j), CoverWidth(wrdDoc, bSize), IIf(CheckBox25.Checked, TextBox2.Text, "")))
+            widest = Math.Max(widest, AddCover(wrdDoc, wrdTbl.Cell(1, 1).Range, OurBooks(j), CoverWidth(wrdDoc, bSize), IIf(CheckBox25.Checked, TextBox2.Text, "")))
             For r As Integer = 0 To rows.Count - 1
-                AddBookItem(wrdTbl.Cell(r + 1, 2).Range, rows(r), items(rows(r)).Text, OurTypes(j), CheckBox22.Checked)
+                AddBookItem(wrdTbl.Cell(r + 1, 2).Range, rows(r), items(rows(r)).Text, OurBooks(j), CheckBox22.Checked)
             Next
             wrdTbl.Borders.OutsideLineStyle = IIf(CheckBox21.Checked, Word.WdLineStyle.wdLineStyleSingle, Word.WdLineStyle.wdLineStyleNone)
             wrdTbl.Borders.InsideLineStyle = IIf(CheckBox24.Checked, Word.WdLineStyle.wdLineStyleSingle, Word.WdLineStyle.wdLineStyleNone)
