@@ -17,18 +17,9 @@ Public Class Form2
         ' Form1 stays hidden until OK or Cancel shows it again.
         Form1.Visible = False ' Do not show 'Form1' until user has made initial selections!
 
-        ' Logos and Verbum
-        Dim logosCnt As Integer = 0
-        Dim verbumCnt As Integer = 0
         ' Only entries matching the checked edition are listed; LogosRbut1 lists IsLogos entries,
         ' LogosRbut2 the rest.
         For lidx = LBound(logosUser.LogosRegUsers) To UBound(logosUser.LogosRegUsers)
-            If logosUser.LogosRegUsers(lidx).IsLogos Then
-                verbumCnt += 1
-            Else
-                logosCnt += 1
-            End If
-
             If LogosRbut1.Checked And logosUser.LogosRegUsers(lidx).IsLogos Then
                 ' Logos: adding UserFolderCbox entries
                 UserFolderCbox.Items.Add(logosUser.LogosRegUsers(lidx).Name)
@@ -80,34 +71,31 @@ Public Class Form2
         Dim prevLRegPath As String = logosUser.L4RegPath
         ' These values are saved so a folder without books can be undone; the restore rebuilds the
         ' derived paths from the saved registry path and folder.
-        Dim prevLExecPath As String = logosUser.L4ExecPath
         Dim prevSpecialFolder As String = logosUser.L4SpecialFolder
-        Dim prevSpecialFolderData As String = logosUser.L4SpecialFolderData
-        Dim prevDocDBfname As String = logosUser.L4DocDBfname
 
         ' Stays -1 if no name matches, and then nothing is changed but a message. If names repeat,
         ' the first match wins.
-        Dim prevIdx As Integer = -1
+        Dim foundIdx As Integer = -1
         Dim logosDir As String = UserFolderCbox.Text
         Dim msgTxt As String = ""
 
         For lidx = LBound(logosUser.LogosRegUsers) To UBound(logosUser.LogosRegUsers)
             If logosUser.LogosRegUsers(lidx).Name = logosDir Then
                 ' Found - Get the 'logosUser.LogosRegUsers(lidx)' index
-                prevIdx = lidx
+                foundIdx = lidx
                 Exit For
             End If
         Next lidx
 
         ' LresChanged is set even when this folder is later rejected, so Cancel still reloads the
         ' previous folder.
-        If prevIdx >= 0 Then
+        If foundIdx >= 0 Then
             ' Update initial settings for 'logosUser'
             logosUser.LresChanged = True
             ' Set Logos Resource (registry) path
-            logosUser.L4RegPath = logosUser.LogosRegUsers(prevIdx).InstallPath
+            logosUser.L4RegPath = logosUser.LogosRegUsers(foundIdx).InstallPath
             logosUser.L4ExecPath = logosUser.L4RegPath
-            logosUser.L4SpecialFolder = logosUser.LogosRegUsers(prevIdx).Name
+            logosUser.L4SpecialFolder = logosUser.LogosRegUsers(foundIdx).Name
             logosUser.L4SpecialFolderData = logosUser.L4SpecialFolder
             logosUser.L4DocDBfname = $"{logosUser.L4RegPath}Documents\{logosUser.L4SpecialFolder}\Documents\DocumentInfo.db"
 
@@ -142,7 +130,7 @@ Public Class Form2
                 Form1.BringToFront()
 
                 ' Make this change permanent
-                logosUser.LogosResIdx = prevIdx
+                logosUser.LogosResIdx = foundIdx
 
                 ' Update Logos RadioButtons with '_Name'
                 Form1.UpdateLogosRbuts()
