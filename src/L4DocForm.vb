@@ -38,11 +38,9 @@ Public Class L4DocForm
 
     Public Sub SetupDBinfo()
         Dim ourDBfile As String
-        Dim estr As String
 
         ourDBfile = Form1.OurDocDBfname
         '=================
-        estr = ""
         ' On failure the form hides, and Panel1 stays hidden and disabled.
         If CollectInfoFromDB(ourDBfile) Then
             'get list of doc types
@@ -63,15 +61,11 @@ Public Class L4DocForm
     Private Sub ShowTypes()
         Dim i As Integer
         Dim cntr As Integer
-        Dim rowCnt As Integer
-        Dim doneret As Boolean
-        Dim ProperCase As String
+        Dim selType As String
         Dim docType As String
         Dim docTitle As String
 
         cntr = 1
-        doneret = True
-        rowCnt = 0
 
         DataGridView1.Rows.Clear()
         ' With AllowUserToAddRows False, this makes one blank row ahead of the data rows. Its
@@ -81,7 +75,7 @@ Public Class L4DocForm
 
         ' IIf evaluates both branches, so Types(TypesPos) is read even when TypesPos is 0, and the
         ' index must always be valid.
-        ProperCase = IIf(TypesPos = 0, "", YourTypeList.Types(TypesPos))
+        selType = IIf(TypesPos = 0, "", YourTypeList.Types(TypesPos))
         DataGridView1.AllowUserToAddRows = True
         For i = 1 To UBound(OurDocs)
             docType = OurDocs(i).Type
@@ -90,10 +84,8 @@ Public Class L4DocForm
                 ' In the unfiltered view the # column is the index into OurDocs; in a filtered
                 ' view it counts 1, 2, 3 within the type.
                 DataGridView1.Rows.Add(i.ToString, docType, docTitle, OurDocs(i).LastAccess, OurDocs(i).Created)
-                rowCnt = rowCnt + 1
-            ElseIf OurDocs(i).Type = ProperCase Then
+            ElseIf OurDocs(i).Type = selType Then
                 DataGridView1.Rows.Add(cntr.ToString, docType, docTitle, OurDocs(i).LastAccess, OurDocs(i).Created)
-                rowCnt = rowCnt + 1
                 cntr = cntr + 1
             End If
         Next i
@@ -111,21 +103,15 @@ Public Class L4DocForm
     ''' </summary>
     Private Function CollectInfoFromDB(ByVal dbName As String, Optional ByRef eStr As String = "") As Boolean
         Dim SQLstr As String = ""
-        Dim invalStr As String = ""
         Dim dirInfo As String = ""
         '====
         Dim cmd As SQLite.SQLiteCommand
         Dim conn As New SQLite.SQLiteConnection
-        Dim valLst As String
         Dim reader As SQLiteDataReader    'faster than dataset
         Dim found As Boolean = False
         '=====
-        Dim sortVals As Boolean = False  'flags if sort neceesary
-        Dim didSrt As Boolean = False
-        Dim fName As String = ""  'name of used to sort data
-        Dim tmpFileName As String
+        Dim errDesc As String
         '==============
-        Dim i As Integer
         Dim ordinal As Int32
 
         'change UI
@@ -262,9 +248,9 @@ Public Class L4DocForm
 ErrHandler:
         eStr = "CollectInfoFromDB: " & eStr
 
-        tmpFileName = Err.Description
-        If Len(tmpFileName) > 0 Then
-            eStr = eStr & vbNewLine & vbNewLine & "Sys Error: " & vbNewLine & tmpFileName
+        errDesc = Err.Description
+        If Len(errDesc) > 0 Then
+            eStr = eStr & vbNewLine & vbNewLine & "Sys Error: " & vbNewLine & errDesc
         End If
         Err.Clear()
         MsgBox(eStr)
@@ -290,7 +276,7 @@ ErrHandler:
         Dim h As Integer
         Dim FoundIt As Boolean = False
         Dim foundPos As Integer = 0
-        Dim L4Line As String  'used to parse lines read from Document file
+        Dim docType As String
 
         ' Rebuilds the distinct type list. Types(0) starts as "All", and each new type string is
         ' appended once, so Count always equals the array length.
@@ -306,17 +292,17 @@ ErrHandler:
 
             For i = 1 To UBound(OurDocs)
                 '==== Get *.THM (type) var
-                L4Line = OurDocs(i).Type
+                docType = OurDocs(i).Type
                 FoundIt = False
                 For h = 0 To YourTypeList.Count - 1
-                    If YourTypeList.Types(h) = L4Line Then
+                    If YourTypeList.Types(h) = docType Then
                         FoundIt = True
                         Exit For
                     End If
                 Next h
                 If Not FoundIt Then
                     ReDim Preserve YourTypeList.Types(YourTypeList.Count)
-                    YourTypeList.Types(YourTypeList.Count) = L4Line
+                    YourTypeList.Types(YourTypeList.Count) = docType
                     YourTypeList.Count += 1
                 End If
             Next i
@@ -326,7 +312,6 @@ ErrHandler:
         End If  'end LocTypes
 
         If TypeRadioButs Is Nothing Then
-            ReDim TypeRadioButs(9)
             TypeRadioButs = New System.Windows.Forms.RadioButton() {RadioButton1, RadioButton2, _
                 RadioButton3, RadioButton4, RadioButton5, _
                 RadioButton6, RadioButton7, RadioButton8, RadioButton9, RadioButton10}
@@ -362,7 +347,7 @@ ErrHandler:
             Else
                 VScrollBar1.SmallChange = 1
                 VScrollBar1.LargeChange = 1
-                VScrollBar1.Maximum = YourTypeList.Count - (UBound(TypeRadioButs) + 1) + 0
+                VScrollBar1.Maximum = YourTypeList.Count - (UBound(TypeRadioButs) + 1)
                 VScrollBar1.Minimum = 0
                 VScrollBar1.Value = 0
                 VScrollBar1.Visible = True
@@ -371,7 +356,6 @@ ErrHandler:
 
         Panel1.Visible = True
         Label4.Visible = False
-        i = IIf(YourTypeList.Count = 0, 0, YourTypeList.Count - 1)  'sets in array, not count
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -379,11 +363,8 @@ ErrHandler:
     End Sub
 
     Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click, RadioButton2.Click, RadioButton8.Click, RadioButton7.Click, RadioButton6.Click, RadioButton5.Click, RadioButton4.Click, RadioButton3.Click, RadioButton10.Click, RadioButton9.Click
-        'warning to wait while loading
         Dim hitPos As Integer = 0
         Dim i As Integer
-        Dim msgCnt As Integer = 0
-        Dim waitMsg() As String = {"Reading Resources for this type", " ", "Please Standby..."}
 
         RadioButPressed = True
         For i = 0 To UBound(TypeRadioButs)
@@ -430,8 +411,6 @@ ErrHandler:
 
     Private Sub VScrollBar1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VScrollBar1.ValueChanged
         'modifies display of keywords if scroller is selected
-        Dim Action As Integer = 0
-
         'maked sure we are not going past end or vert scroller for some reason
         If (UBound(TypeRadioButs) + VScrollBar1.Value) > YourTypeList.Count Then
             VScrollBar1.Value = YourTypeList.Count - UBound(TypeRadioButs)
@@ -469,12 +448,9 @@ ErrHandler:
     Private Sub BuildDocumentDocx() Handles Button12.Click
         Dim i As Integer
         Dim h As Integer
-        Dim act As Integer = 0
         Dim SrcdDoc As String
-        Dim numSrcd As Integer     'num of srcd entries
-        Dim IsUnicode As Boolean
-        Dim oldchar As String
-        Dim Charval As Integer, LCID As Integer, z As Integer
+        Dim hexBytes As String
+        Dim Charval As Integer, z As Integer
         Dim j As Integer
         Dim L4Char As String
 
@@ -484,7 +460,7 @@ ErrHandler:
         Dim wrdDoc As Word.Document
         Dim startPos As Integer = 1
         Dim wrdPrgrf As Word.Paragraph
-        Dim offset As Integer = 0
+        Dim endPos As Integer = 0
 
         '=== vars for parsing & UTF-8 codding ===
         Dim tmpStr As String
@@ -520,13 +496,13 @@ ErrHandler:
         ' written.
         If TypesPos = 0 Then   'All types
             startPos = 1
-            offset = UBound(YourTypeList.Types)
+            endPos = UBound(YourTypeList.Types)
         Else
             startPos = TypesPos
-            offset = TypesPos
+            endPos = TypesPos
         End If
 
-        For i = startPos To offset
+        For i = startPos To endPos
             'find type selected
             Location = "Adding doc type paragraph"
             wrdPrgrf = wrdDoc.Content.Paragraphs.Add
@@ -578,7 +554,6 @@ ErrHandler:
                 End If
                 SrcdDoc = Trim(SrcdDoc)
 
-                IsUnicode = False  'default to normal 1 char display
                 ' Builds the title part of the link. A space becomes "_", and digits, "-" and
                 ' characters from "A" to "~" stay as they are. Everything else becomes "$" plus
                 ' its hex code, so "Acts 2:1" gives "Acts_2$3A1" because ":" is 58, hex 3A.
@@ -594,15 +569,13 @@ ErrHandler:
                         ' "$E2$82$AC". Hex adds no leading zero, so a code below 16, such as a
                         ' tab, gives a single digit "$9".
                         If Charval > 255 Then
-                            IsUnicode = True
                             encodedBytes = myUTF8.GetBytes(L4Char)
 
-                            LCID = Charval
-                            oldchar = ""
+                            hexBytes = ""
                             For z = LBound(encodedBytes) To UBound(encodedBytes)
-                                oldchar = oldchar & "$" & Trim(Hex(encodedBytes(z)))
+                                hexBytes = hexBytes & "$" & Trim(Hex(encodedBytes(z)))
                             Next z
-                            tmpStr = tmpStr & oldchar
+                            tmpStr = tmpStr & hexBytes
                         Else
                             hexval = Hex(AscW(L4Char))
                             tmpStr = tmpStr & "$" & Trim(hexval)
