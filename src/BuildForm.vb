@@ -47,7 +47,6 @@ Partial Public Class BuildForm
         Dim found As Boolean
         Dim i As Integer
         Dim lcv As Integer
-        Dim cnt As Integer = 0
         Dim idx() As Integer
         Dim b As Boolean
         b = False
@@ -57,7 +56,6 @@ Partial Public Class BuildForm
             lcv = 1
             ' Starts as an empty array with UBound -1, which the later check and loop rely on.
             ReDim idx(-1)
-            i = UBound(idx)
             Do
                 b = Parse(Form1.TextBox1.Text, Dummy, lcv, vbCrLf, False)
                 If b Then
