@@ -47,6 +47,13 @@ Public Class Form1
     End Function
 
     ''' <summary>
+    ''' The current user folder's LibraryCatalog folder, which holds catalog.db and Covers.
+    ''' </summary>
+    Private Function CatalogFolder() As String
+        Return Path.Combine(logosUser.L4RegPath, "Data", logosUser.L4SpecialFolderData, "LibraryCatalog")
+    End Function
+
+    ''' <summary>
     ''' Every folder under an edition's Data folder is one of its user folders.
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -101,7 +108,7 @@ Public Class Form1
     ''' copy behind and is told in msgTxt.
     ''' </summary>
     Public Sub GetCopyOfDB(ByVal Catalog As Boolean, ByRef msgTxt As String)
-        Dim source As String = If(Catalog, Path.Combine(logosUser.L4RegPath, "Data", logosUser.L4SpecialFolderData, "LibraryCatalog", "catalog.db"), logosUser.L4DocDBfname)
+        Dim source As String = If(Catalog, Path.Combine(CatalogFolder(), "catalog.db"), logosUser.L4DocDBfname)
         Dim copy As String = CopyName(Catalog)
         Directory.CreateDirectory(WorkDir)
         File.Delete(copy)
@@ -119,7 +126,7 @@ Public Class Form1
     ''' </summary>
     Public Sub ReadlibraryInfoFromCatalogDB(ByRef msgTxt As String, ByVal ShowErrors As Boolean)
         Dim books As New List(Of CatalogEntry) From {New CatalogEntry}
-        Dim covers As String = Path.Combine(logosUser.L4RegPath, "Data", logosUser.L4SpecialFolderData, "LibraryCatalog", "Covers")
+        Dim covers As String = Path.Combine(CatalogFolder(), "Covers")
         Try
             Using conn As New SQLiteConnection("Data Source=" & CopyName(True) & ";Read Only=True;")
                 conn.Open()
